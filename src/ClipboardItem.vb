@@ -53,6 +53,8 @@ Public Class ClipboardItem
 
     Private Sub mouse_click(sender As Object, e As EventArgs) Handles Me.MouseClick, lblTitle.Click, lblMeta.MouseClick, picType.MouseClick
         click_event()
+        ' A click on a label or icon doesn't focus the entry, and UI_KeyDown needs the focus.
+        Focus()
     End Sub
 
     Public Sub click_event()
