@@ -53,7 +53,7 @@ Public Class ClipboardItem
 
     Private Sub mouse_click(sender As Object, e As EventArgs) Handles Me.MouseClick, lblTitle.Click, lblMeta.MouseClick, picType.MouseClick
         click_event()
-        ' A click on a label or icon doesn't focus the entry, and UI_KeyDown needs the focus.
+        ' A click on a label or icon doesn't focus the entry, and ClipboardItem_KeyDown needs the focus.
         Focus()
     End Sub
 
@@ -116,7 +116,7 @@ Public Class ClipboardItem
             BackColor = inactive_color
         End If
     End Sub
-    Private Sub UI_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub ClipboardItem_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Delete And active Then
             close_me()
         End If
