@@ -2,7 +2,7 @@ Public Class frmSearch
     ''' <summary>
     ''' This runs on every activation, so focus returns to the box each time the dialog shows.
     ''' </summary>
-    Private Sub frmAbout_Load(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub frmSearch_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         '' Give focus to text box
         txtSearch.Focus()
     End Sub
