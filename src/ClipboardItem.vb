@@ -77,9 +77,7 @@ Public Class ClipboardItem
             UI.lbl.Multiline = True
             UI.lbl.BorderStyle = BorderStyle.None
             ' An empty menu replaces the text box's default right-click menu.
-            Dim menu As New ContextMenu()
-            UI.lbl.ContextMenu = menu
-
+            UI.lbl.ContextMenu = New ContextMenu()
             UI.lbl.Dock = DockStyle.Fill
             UI.lbl.ScrollBars = ScrollBars.Both
             UI.pnlTools.Visible = True
